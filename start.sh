@@ -34,4 +34,4 @@ trap 'kill $(jobs -p) 2>/dev/null' EXIT
 fastcgi-mono-server4 /applications=/:"$site" /socket=tcp:127.0.0.1:$FASTCGI_PORT &
 nginx -p "$run" -c "$run/nginx.conf" &
 echo "Employee Search: http://127.0.0.1:$PORT/OP/Employeesearch.aspx"
-wait
+wait -n

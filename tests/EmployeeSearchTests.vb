@@ -19,7 +19,10 @@ Public Class SiteFixture
                 If Client.GetAsync(Url).Result.StatusCode = HttpStatusCode.OK Then Return
             Catch ex As AggregateException
             End Try
-            If site.HasExited OrElse Date.Now > deadline Then Throw New Exception("The site did not start")
+            If site.HasExited OrElse Date.Now > deadline Then
+                site.Kill(True)
+                Throw New Exception("The site did not start")
+            End If
             Threading.Thread.Sleep(1000)
         Loop
     End Sub
