@@ -2,7 +2,8 @@
 Public Class SiteFixture
     Implements IDisposable
 
-    Public Const Url As String = "http://127.0.0.1:8090/OP/Employeesearch.aspx"
+    Private Const Port As String = "8090"
+    Public Const Url As String = "http://127.0.0.1:" & Port & "/OP/Employeesearch.aspx"
     Public ReadOnly Client As New HttpClient()
     Private ReadOnly site As Process
 
@@ -10,7 +11,7 @@ Public Class SiteFixture
         Dim root As String = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "..", "..", "..", ".."))
         File.Delete(Path.Combine(root, "src", "App_Data", "employees.db"))
         Dim info As New ProcessStartInfo(Path.Combine(root, "start.sh"))
-        info.Environment("PORT") = "8090"
+        info.Environment("PORT") = Port
         site = Process.Start(info)
         Client.DefaultRequestHeaders.UserAgent.ParseAdd("Mozilla/5.0 (X11; Linux x86_64) AppleWebKit/537.36 (KHTML, like Gecko) Chrome/130.0 Safari/537.36")
         Dim deadline As Date = Date.Now.AddMinutes(3)
