@@ -58,9 +58,14 @@ Public Class EmployeeSearchTests
         Return client.SendAsync(request).Result
     End Function
 
-    Private Function Search(ByVal code As String, ByVal name As String, Optional ByVal async As Boolean = False) As String
-        Dim response As HttpResponseMessage = PostBack(New Dictionary(Of String, String) From {
+    ' Presses Search with these texts in the boxes.
+    Private Function PostSearch(ByVal code As String, ByVal name As String, Optional ByVal async As Boolean = False) As HttpResponseMessage
+        Return PostBack(New Dictionary(Of String, String) From {
             {"txtempcode", code}, {"txtempname", name}, {"btnsearch", "Search Advance [Alt+R]"}}, async)
+    End Function
+
+    Private Function Search(ByVal code As String, ByVal name As String, Optional ByVal async As Boolean = False) As String
+        Dim response As HttpResponseMessage = PostSearch(code, name, async)
         Assert.Equal(HttpStatusCode.OK, response.StatusCode)
         Return response.Content.ReadAsStringAsync().Result
     End Function
@@ -120,8 +125,7 @@ Public Class EmployeeSearchTests
 
     <Fact>
     Public Sub MarkupInABoxIsRefused()
-        Dim response As HttpResponseMessage = PostBack(New Dictionary(Of String, String) From {
-            {"txtempcode", ""}, {"txtempname", "<b>"}, {"btnsearch", "Search Advance [Alt+R]"}})
+        Dim response As HttpResponseMessage = PostSearch("", "<b>")
         Assert.Equal(HttpStatusCode.InternalServerError, response.StatusCode)
         Assert.Contains("potentially dangerous Request.Form value", response.Content.ReadAsStringAsync().Result)
     End Sub
